@@ -424,19 +424,20 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Each radio maps to a fixed tab index, in the order 0 SA, 1 LS, 2 SF, 3 LV. EndDrawing picks
-    ''' its conversion by the same indices.
+    ''' its conversion by the same indices. CheckedChanged is raised for the radio being unchecked
+    ''' too, so only the radio that is now checked selects its tab.
     ''' </summary>
     Private Sub radSAMap_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radSAMap.CheckedChanged
-        TabControl1.SelectTab(0)
+        If radSAMap.Checked Then TabControl1.SelectTab(0)
     End Sub
     Private Sub radLSMap_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radLSMap.CheckedChanged
-        TabControl1.SelectTab(1)
+        If radLSMap.Checked Then TabControl1.SelectTab(1)
     End Sub
     Private Sub radSFMap_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radSFMap.CheckedChanged
-        TabControl1.SelectTab(2)
+        If radSFMap.Checked Then TabControl1.SelectTab(2)
     End Sub
     Private Sub radLVMap_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radLVMap.CheckedChanged
-        TabControl1.SelectTab(3)
+        If radLVMap.Checked Then TabControl1.SelectTab(3)
     End Sub
     ''' <summary>
     ''' Keeps the radios in step when the user clicks a tab directly. Selecting the tab that is
