@@ -681,11 +681,14 @@ Partial Public Class Form1
         NullAllArrays()
         CarNums = 0
         Occ = 0
-        ' Each line of txtASV goes through all four parsers in this order. A line that none of
-        ' them accepts adds nothing to Occ.
+        ' Every line of txtASV is counted before any is plotted, so the row a model gets when it
+        ' is first plotted shows all its occurrences. A line that no parser accepts adds nothing
+        ' to Occ.
         For TempInt = 0 To (txtASV.Lines.Length - 1)
             AccCStatement(txtASV.Lines(TempInt))
             AccCStatementEx(txtASV.Lines(TempInt))
+        Next
+        For TempInt = 0 To (txtASV.Lines.Length - 1)
             SplitStatement(txtASV.Lines(TempInt))
             SplitStatementEx(txtASV.Lines(TempInt))
         Next

@@ -634,12 +634,12 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Counts AddStaticVehicle lines by their first field only. Occ is shared with AccCStatementEx
-    ''' and is checked before it is raised, so at most 71 lines are counted across both subs.
+    ''' and is checked before it is raised, so at most 70 lines are counted across both subs.
     ''' </summary>
     Public Sub AccCStatement(ByVal Line As String)
         'Used to count the number of occurances each vehicle is used on the map.
         'Depreciated, use accCStatementEX instead
-        If Occ > 70 Then Exit Sub
+        If Occ >= 70 Then Exit Sub
         Dim Position As Integer = 0
         Dim Model As Integer = 0
         Dim CheckText As String = Nothing
@@ -662,10 +662,10 @@ Partial Public Class Form1
             End If
 
         Next
-        ' Occ rises for every line that gets this far, including lines with no comma or a model
-        ' outside 400 to 612, so such lines still use up the limit.
-        Occ = Occ + 1
+        ' Only a model from 400 to 612 raises Occ, so a line with no comma or another model is
+        ' not counted and does not use up the limit.
         If Model - 400 >= 0 And Model - 400 <= 212 Then
+            Occ = Occ + 1
             CarCounts(Model - 400) = CarCounts(Model - 400) + 1
         End If
 
@@ -677,7 +677,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub AccCStatementEx(ByVal Line As String)
         'Counts the number of occurances of an entry. Used to generate the Vehicles Used table.
-        If Occ > 70 Then Exit Sub
+        If Occ >= 70 Then Exit Sub
         Dim Position As Integer = 0
         Dim Model As Integer = 0
         Dim CheckText As String = Nothing
@@ -700,8 +700,8 @@ Partial Public Class Form1
             End If
 
         Next
-        Occ = Occ + 1
         If Model - 400 >= 0 And Model - 400 <= 212 Then
+            Occ = Occ + 1
             CarCounts(Model - 400) = CarCounts(Model - 400) + 1
         End If
 
