@@ -147,9 +147,8 @@ Partial Public Class Form1
       ByVal ColumnIndex As Integer, ByVal Color As System.Drawing.Color)
         Dim objCell As Object = GetCell(Grid, RowIndex, ColumnIndex)
         objCell.Style.BackColor = Color
-        ColorArray(RowIndex) = Color
         objCell = GetCell(Grid, RowIndex, 0)
-        ' The color is also stored under the ID minus 400, so ID 400 maps to index 0. IDs below
+        ' The color is stored under the ID minus 400, so ID 400 maps to index 0. IDs below
         ' 400, or beyond the array's bound, throw IndexOutOfRangeException.
         ColorArray(objCell.Value - 400) = Color
     End Sub
