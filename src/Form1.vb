@@ -57,15 +57,17 @@ Partial Public Class Form1
     Private CarCounts(CarTypes) As Integer
     Private BlipSize As Integer = 4
     ''' <summary>
-    ''' 24bpp RGB has no alpha channel, so anything drawn here is fully opaque. Each map bitmap has
-    ''' its own fixed size, so drawing code has to use the matching bitmap for each map.
+    ''' NewPic is 24bpp RGB, which has no alpha channel. The city bitmaps keep the default 32bpp
+    ''' ARGB: their picture boxes size themselves to the image, and Mono does not repaint such a
+    ''' box when its image is a 24bpp one. Each map bitmap has its own fixed size, so drawing code
+    ''' has to use the matching bitmap for each map.
     ''' </summary>
     Private NewPic As New Bitmap(512, 512, System.Drawing.Imaging.PixelFormat.Format24bppRgb)
-    Private NewLSPic As New Bitmap(737, 565, System.Drawing.Imaging.PixelFormat.Format24bppRgb)
-    Private NewSFPic As New Bitmap(520, 595, System.Drawing.Imaging.PixelFormat.Format24bppRgb)
-    Private NewLVPic As New Bitmap(637, 634, System.Drawing.Imaging.PixelFormat.Format24bppRgb)
+    Private NewLSPic As New Bitmap(737, 565)
+    Private NewSFPic As New Bitmap(520, 595)
+    Private NewLVPic As New Bitmap(637, 634)
     ''' <summary>
-    ''' Unlike the map bitmaps, this one uses the default 32bpp ARGB format, so the key keeps an
+    ''' Like the city bitmaps, this one uses the default 32bpp ARGB format, so the key keeps an
     ''' alpha channel.
     ''' </summary>
     Private Key As New Bitmap(340, 375)
