@@ -103,7 +103,11 @@ Partial Public Class Form1
     End Sub
 
     Private Sub lblSAMP_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblSAMP.LinkClicked
-        Process.Start("http://www.sa-mp.com")
+        Try
+            Process.Start("http://www.sa-mp.com")
+        Catch ex As System.ComponentModel.Win32Exception
+            Process.Start("xdg-open", "http://www.sa-mp.com")
+        End Try
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

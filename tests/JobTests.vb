@@ -239,4 +239,23 @@ Public Class JobTests
         WhenDialogOpens(AddressOf Cancel)
         Raise(Main.PictureBox1, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 50, 50, 0))
     End Sub
+
+    <Fact>
+    Public Sub SiteLinkOpensTheAddressAndKeepsTheWindow()
+        Dim Record = Path.GetTempFileName()
+        Dim Stubs = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs"))
+        Environment.SetEnvironmentVariable("PATH", Stubs & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
+        Environment.SetEnvironmentVariable("XDG_OPEN_RECORD", Record)
+        Plot(Infernus)
+
+        Raise(Main.lblSAMP, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Main.lblSAMP.Links(0)))
+
+        Dim Wait = Stopwatch.StartNew()
+        While File.ReadAllText(Record) = "" AndAlso Wait.ElapsedMilliseconds < 5000
+            Threading.Thread.Sleep(50)
+        End While
+        Assert.Equal("http://www.sa-mp.com" & vbLf, File.ReadAllText(Record))
+        Assert.True(Main.Visible)
+        Assert.Equal("Plotting Result: Success", Main.lblStatus.Text)
+    End Sub
 End Class
