@@ -133,7 +133,8 @@ Partial Public Class Form1
         ' Header cells report -1 for the row or column, so they are ignored.
         If e.ColumnIndex < 0 OrElse e.RowIndex < 0 Then Exit Sub
         If dat.Columns(e.ColumnIndex).Name = "clmColor" Then
-            clrOutline.ShowDialog()
+            ' A cancelled dialog leaves the cell and the vehicle's colour as they were.
+            If clrOutline.ShowDialog() <> DialogResult.OK Then Exit Sub
             ' The color column is addressed by index 2 here, not by name.
             SetCellBackColor(datSetup, e.RowIndex, 2, clrOutline.Color)
         End If

@@ -630,7 +630,8 @@ Partial Public Class Form1
     End Sub
     Private Sub btnOutline_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOutline.Click
         lblStatus.Text = "Editing blip outline color."
-        clrOutline.ShowDialog()
+        ' The dialog is shared with the Blip Color cells, so a cancel must not apply its colour.
+        If clrOutline.ShowDialog() <> DialogResult.OK Then Exit Sub
         OutlineColor = clrOutline.Color
         btnOutline.BackColor = clrOutline.Color
         lblStatus.Text = "Blip color has been successfully changed."

@@ -13,7 +13,7 @@ Partial Public Class Form1
         Dim VehicleID As Integer = 0
         Dim PosX As Single, PosY As Single, PosZ As Single
         Dim CurrObject As String = Nothing
-        Dim Drawer As Pen, br As SolidBrush
+        Dim Drawer As Pen = Nothing, br As SolidBrush
         Dim G1 As Graphics, G2 As Graphics, BO As Graphics, G3 As Graphics, G4 As Graphics
         ' In VB string comparison Nothing equals "", so an empty line also exits here.
         If Line = Nothing Then Exit Sub
@@ -62,6 +62,7 @@ Partial Public Class Form1
         ' CarCounts must each hold at least 213 entries.
         If VehicleID - 400 >= 0 And VehicleID - 400 <= 212 Then
             Dim testarray() As String
+            Dim NewModel As Boolean = Not CarCounted(VehicleID - 400)
             ' This runs once per distinct model. CarNums counts distinct models and also sets the
             ' legend slot below.
             If Not CarCounted(VehicleID - 400) Then
@@ -270,243 +271,251 @@ Partial Public Class Form1
                     picLVHy.Invalidate()
                 End If
             End If
-            ' The legend is redrawn on every call, not only for new models. Like the maps, it
-            ' draws over its own earlier image so existing entries stay.
-            G4 = Graphics.FromImage(Key)
-            G4.InterpolationMode = InterpolationMode.HighQualityBicubic
-            G4.DrawImage(PictureBox2.Image, 0, 0, 340, 375)
-            ' Legend slots fill columns of 19 rows, 15 px apart from y = 40, with columns at x =
-            ' 10, 93, 176 and 259. For example, CarNums 21 gives column 2, row 2, at (93, 55).
-            ' Above 70, XPos and YPos keep their last values, so the entry overwrites the previous
-            ' slot.
-            Select Case CarNums
-                Case 1
-                    XPos = 10
-                    YPos = 40
-                Case 2
-                    XPos = 10
-                    YPos = 55
-                Case 3
-                    XPos = 10
-                    YPos = 70
-                Case 4
-                    XPos = 10
-                    YPos = 85
-                Case 5
-                    XPos = 10
-                    YPos = 100
-                Case 6
-                    XPos = 10
-                    YPos = 115
-                Case 7
-                    XPos = 10
-                    YPos = 130
-                Case 8
-                    XPos = 10
-                    YPos = 145
-                Case 9
-                    XPos = 10
-                    YPos = 160
-                Case 10
-                    XPos = 10
-                    YPos = 175
-                Case 11
-                    XPos = 10
-                    YPos = 190
-                Case 12
-                    XPos = 10
-                    YPos = 205
-                Case 13
-                    XPos = 10
-                    YPos = 220
-                Case 14
-                    XPos = 10
-                    YPos = 235
-                Case 15
-                    XPos = 10
-                    YPos = 250
-                Case 16
-                    XPos = 10
-                    YPos = 265
-                Case 17
-                    XPos = 10
-                    YPos = 280
-                Case 18
-                    XPos = 10
-                    YPos = 295
-                Case 19
-                    XPos = 10
-                    YPos = 310
-                Case 20
-                    XPos = 93
-                    YPos = 40
-                Case 21
-                    XPos = 93
-                    YPos = 55
-                Case 22
-                    XPos = 93
-                    YPos = 70
-                Case 23
-                    XPos = 93
-                    YPos = 85
-                Case 24
-                    XPos = 93
-                    YPos = 100
-                Case 25
-                    XPos = 93
-                    YPos = 115
-                Case 26
-                    XPos = 93
-                    YPos = 130
-                Case 27
-                    XPos = 93
-                    YPos = 145
-                Case 28
-                    XPos = 93
-                    YPos = 160
-                Case 29
-                    XPos = 93
-                    YPos = 175
-                Case 30
-                    XPos = 93
-                    YPos = 190
-                Case 31
-                    XPos = 93
-                    YPos = 205
-                Case 32
-                    XPos = 93
-                    YPos = 220
-                Case 33
-                    XPos = 93
-                    YPos = 235
-                Case 34
-                    XPos = 93
-                    YPos = 250
-                Case 35
-                    XPos = 93
-                    YPos = 265
-                Case 36
-                    XPos = 93
-                    YPos = 280
-                Case 37
-                    XPos = 93
-                    YPos = 295
-                Case 38
-                    XPos = 93
-                    YPos = 310
-                Case 39
-                    XPos = 176
-                    YPos = 40
-                Case 40
-                    XPos = 176
-                    YPos = 55
-                Case 41
-                    XPos = 176
-                    YPos = 70
-                Case 42
-                    XPos = 176
-                    YPos = 85
-                Case 43
-                    XPos = 176
-                    YPos = 100
-                Case 44
-                    XPos = 176
-                    YPos = 115
-                Case 45
-                    XPos = 176
-                    YPos = 130
-                Case 46
-                    XPos = 176
-                    YPos = 145
-                Case 47
-                    XPos = 176
-                    YPos = 160
-                Case 48
-                    XPos = 176
-                    YPos = 175
-                Case 49
-                    XPos = 176
-                    YPos = 190
-                Case 50
-                    XPos = 176
-                    YPos = 205
-                Case 51
-                    XPos = 176
-                    YPos = 220
-                Case 52
-                    XPos = 176
-                    YPos = 235
-                Case 53
-                    XPos = 176
-                    YPos = 250
-                Case 54
-                    XPos = 176
-                    YPos = 265
-                Case 55
-                    XPos = 176
-                    YPos = 280
-                Case 56
-                    XPos = 176
-                    YPos = 295
-                Case 57
-                    XPos = 176
-                    YPos = 310
-                Case 58
-                    XPos = 259
-                    YPos = 40
-                Case 59
-                    XPos = 259
-                    YPos = 55
-                Case 60
-                    XPos = 259
-                    YPos = 70
-                Case 61
-                    XPos = 259
-                    YPos = 85
-                Case 62
-                    XPos = 259
-                    YPos = 100
-                Case 63
-                    XPos = 259
-                    YPos = 115
-                Case 64
-                    XPos = 259
-                    YPos = 130
-                Case 65
-                    XPos = 259
-                    YPos = 145
-                Case 66
-                    XPos = 259
-                    YPos = 160
-                Case 67
-                    XPos = 259
-                    YPos = 175
-                Case 68
-                    XPos = 259
-                    YPos = 190
-                Case 69
-                    XPos = 259
-                    YPos = 205
-                Case 70
-                    XPos = 259
-                    YPos = 220
-            End Select
-            ' The 8 px colour swatch uses the same brush as the map marker, so the legend colour
-            ' matches the marker.
-            G4.FillRectangle(br, XPos, YPos, 8, 8)
-            Dim ff As New Font("Times New Roman", 10, FontStyle.Regular)
-            ' The name is drawn 12 px to the right of the swatch.
-            G4.DrawString(CarNames(VehicleID - 400), ff, Brushes.Black, XPos + 12, YPos - 2)
-            Dim Drawer2 As New Pen(OutlineColor)
-            ' The legend swatch is always outlined, whatever radOutlineYes says.
-            G4.DrawRectangle(Drawer2, XPos, YPos, 8, 8)
-            PictureBox2.Image = Key
-            PictureBox2.Invalidate()
-            ' G1 to G3 are released here on every path through the range check, including when
-            ' their map was not selected.
+            ' The legend gets an entry only when a model is first seen, in the slot of its CarNums.
+            ' Like the maps, it draws over its own earlier image so existing entries stay.
+            If NewModel Then
+                G4 = Graphics.FromImage(Key)
+                G4.InterpolationMode = InterpolationMode.HighQualityBicubic
+                G4.DrawImage(PictureBox2.Image, 0, 0, 340, 375)
+                ' Legend slots fill columns of 19 rows, 15 px apart from y = 40, with columns at x =
+                ' 10, 93, 176 and 259. For example, CarNums 21 gives column 2, row 2, at (93, 55).
+                ' Above 70, XPos and YPos keep their last values, so the entry overwrites the previous
+                ' slot.
+                Select Case CarNums
+                    Case 1
+                        XPos = 10
+                        YPos = 40
+                    Case 2
+                        XPos = 10
+                        YPos = 55
+                    Case 3
+                        XPos = 10
+                        YPos = 70
+                    Case 4
+                        XPos = 10
+                        YPos = 85
+                    Case 5
+                        XPos = 10
+                        YPos = 100
+                    Case 6
+                        XPos = 10
+                        YPos = 115
+                    Case 7
+                        XPos = 10
+                        YPos = 130
+                    Case 8
+                        XPos = 10
+                        YPos = 145
+                    Case 9
+                        XPos = 10
+                        YPos = 160
+                    Case 10
+                        XPos = 10
+                        YPos = 175
+                    Case 11
+                        XPos = 10
+                        YPos = 190
+                    Case 12
+                        XPos = 10
+                        YPos = 205
+                    Case 13
+                        XPos = 10
+                        YPos = 220
+                    Case 14
+                        XPos = 10
+                        YPos = 235
+                    Case 15
+                        XPos = 10
+                        YPos = 250
+                    Case 16
+                        XPos = 10
+                        YPos = 265
+                    Case 17
+                        XPos = 10
+                        YPos = 280
+                    Case 18
+                        XPos = 10
+                        YPos = 295
+                    Case 19
+                        XPos = 10
+                        YPos = 310
+                    Case 20
+                        XPos = 93
+                        YPos = 40
+                    Case 21
+                        XPos = 93
+                        YPos = 55
+                    Case 22
+                        XPos = 93
+                        YPos = 70
+                    Case 23
+                        XPos = 93
+                        YPos = 85
+                    Case 24
+                        XPos = 93
+                        YPos = 100
+                    Case 25
+                        XPos = 93
+                        YPos = 115
+                    Case 26
+                        XPos = 93
+                        YPos = 130
+                    Case 27
+                        XPos = 93
+                        YPos = 145
+                    Case 28
+                        XPos = 93
+                        YPos = 160
+                    Case 29
+                        XPos = 93
+                        YPos = 175
+                    Case 30
+                        XPos = 93
+                        YPos = 190
+                    Case 31
+                        XPos = 93
+                        YPos = 205
+                    Case 32
+                        XPos = 93
+                        YPos = 220
+                    Case 33
+                        XPos = 93
+                        YPos = 235
+                    Case 34
+                        XPos = 93
+                        YPos = 250
+                    Case 35
+                        XPos = 93
+                        YPos = 265
+                    Case 36
+                        XPos = 93
+                        YPos = 280
+                    Case 37
+                        XPos = 93
+                        YPos = 295
+                    Case 38
+                        XPos = 93
+                        YPos = 310
+                    Case 39
+                        XPos = 176
+                        YPos = 40
+                    Case 40
+                        XPos = 176
+                        YPos = 55
+                    Case 41
+                        XPos = 176
+                        YPos = 70
+                    Case 42
+                        XPos = 176
+                        YPos = 85
+                    Case 43
+                        XPos = 176
+                        YPos = 100
+                    Case 44
+                        XPos = 176
+                        YPos = 115
+                    Case 45
+                        XPos = 176
+                        YPos = 130
+                    Case 46
+                        XPos = 176
+                        YPos = 145
+                    Case 47
+                        XPos = 176
+                        YPos = 160
+                    Case 48
+                        XPos = 176
+                        YPos = 175
+                    Case 49
+                        XPos = 176
+                        YPos = 190
+                    Case 50
+                        XPos = 176
+                        YPos = 205
+                    Case 51
+                        XPos = 176
+                        YPos = 220
+                    Case 52
+                        XPos = 176
+                        YPos = 235
+                    Case 53
+                        XPos = 176
+                        YPos = 250
+                    Case 54
+                        XPos = 176
+                        YPos = 265
+                    Case 55
+                        XPos = 176
+                        YPos = 280
+                    Case 56
+                        XPos = 176
+                        YPos = 295
+                    Case 57
+                        XPos = 176
+                        YPos = 310
+                    Case 58
+                        XPos = 259
+                        YPos = 40
+                    Case 59
+                        XPos = 259
+                        YPos = 55
+                    Case 60
+                        XPos = 259
+                        YPos = 70
+                    Case 61
+                        XPos = 259
+                        YPos = 85
+                    Case 62
+                        XPos = 259
+                        YPos = 100
+                    Case 63
+                        XPos = 259
+                        YPos = 115
+                    Case 64
+                        XPos = 259
+                        YPos = 130
+                    Case 65
+                        XPos = 259
+                        YPos = 145
+                    Case 66
+                        XPos = 259
+                        YPos = 160
+                    Case 67
+                        XPos = 259
+                        YPos = 175
+                    Case 68
+                        XPos = 259
+                        YPos = 190
+                    Case 69
+                        XPos = 259
+                        YPos = 205
+                    Case 70
+                        XPos = 259
+                        YPos = 220
+                End Select
+                ' The 8 px colour swatch uses the same brush as the map marker, so the legend colour
+                ' matches the marker.
+                G4.FillRectangle(br, XPos, YPos, 8, 8)
+                Dim ff As New Font("Times New Roman", 10, FontStyle.Regular)
+                ' The name is drawn 12 px to the right of the swatch.
+                G4.DrawString(CarNames(VehicleID - 400), ff, Brushes.Black, XPos + 12, YPos - 2)
+                Dim Drawer2 As New Pen(OutlineColor)
+                ' The legend swatch is always outlined, whatever radOutlineYes says.
+                G4.DrawRectangle(Drawer2, XPos, YPos, 8, 8)
+                PictureBox2.Image = Key
+                PictureBox2.Invalidate()
+                ff.Dispose()
+                Drawer2.Dispose()
+                G4.Dispose()
+            End If
+            ' G1 to BO, the brush and the outline pen are released here on every path through the
+            ' range check, including when their map was not selected.
             G1.Dispose()
             G2.Dispose()
             G3.Dispose()
+            BO.Dispose()
+            br.Dispose()
+            If Drawer IsNot Nothing Then Drawer.Dispose()
         End If
     End Sub
 End Class

@@ -84,6 +84,7 @@ Partial Public Class Form1
             ' Only model ids 400 to 612 are used. Every table here is indexed by Model - 400 and
             ' so needs 213 entries. CarCounted keeps a model to one table row, added the first
             ' time it is met.
+            Dim NewModel As Boolean = Not CarCounted(Model - 400)
             If CarCounted(Model - 400) = False Then
 
 
@@ -435,199 +436,206 @@ Partial Public Class Form1
 
             End If
 
-            ' The legend is redrawn from the picture shown in PictureBox2, so its entries build up
-            ' in the same way as the map blips.
-            Dim Keys As Graphics = Graphics.FromImage(Key)
+            ' The legend gets an entry only when a model is first seen. It is redrawn from the
+            ' picture in PictureBox2, so its entries build up in the same way as the map blips.
+            If NewModel Then
+                Dim Keys As Graphics = Graphics.FromImage(Key)
 
-            Keys.InterpolationMode = InterpolationMode.HighQualityBicubic
-            Keys.DrawImage(Me.PictureBox2.Image, 0, 0, 340, 375)
+                Keys.InterpolationMode = InterpolationMode.HighQualityBicubic
+                Keys.DrawImage(Me.PictureBox2.Image, 0, 0, 340, 375)
 
-            ' Legend slots run down three columns at x 40, 140 and 240, 19 rows each, 15 pixels
-            ' apart from y 40. The 20th entry starts the second column at (140, 40). Beyond 50 no
-            ' case matches, and XPos and YPos keep their last values.
-            Select Case CarNums
-                Case 1
-                    XPos = 40
-                    YPos = 40
-                Case 2
-                    XPos = 40
-                    YPos = 55
-                Case 3
-                    XPos = 40
-                    YPos = 70
-                Case 4
-                    XPos = 40
-                    YPos = 85
-                Case 5
-                    XPos = 40
-                    YPos = 100
-                Case 6
-                    XPos = 40
-                    YPos = 115
-                Case 7
-                    XPos = 40
-                    YPos = 130
-                Case 8
-                    XPos = 40
-                    YPos = 145
-                Case 9
-                    XPos = 40
-                    YPos = 160
-                Case 10
-                    XPos = 40
-                    YPos = 175
-                Case 11
-                    XPos = 40
-                    YPos = 190
-                Case 12
-                    XPos = 40
-                    YPos = 205
-                Case 13
-                    XPos = 40
-                    YPos = 220
-                Case 14
-                    XPos = 40
-                    YPos = 235
-                Case 15
-                    XPos = 40
-                    YPos = 250
-                Case 16
-                    XPos = 40
-                    YPos = 265
-                Case 17
-                    XPos = 40
-                    YPos = 280
-                Case 18
-                    XPos = 40
-                    YPos = 295
-                Case 19
-                    XPos = 40
-                    YPos = 310
-                Case 20
-                    XPos = 140
-                    YPos = 40
-                Case 21
-                    XPos = 140
-                    YPos = 55
-                Case 22
-                    XPos = 140
-                    YPos = 70
-                Case 23
-                    XPos = 140
-                    YPos = 85
-                Case 24
-                    XPos = 140
-                    YPos = 100
-                Case 25
-                    XPos = 140
-                    YPos = 115
-                Case 26
-                    XPos = 140
-                    YPos = 130
-                Case 27
-                    XPos = 140
-                    YPos = 145
-                Case 28
-                    XPos = 140
-                    YPos = 160
-                Case 29
-                    XPos = 140
-                    YPos = 175
-                Case 30
-                    XPos = 140
-                    YPos = 190
-                Case 31
-                    XPos = 140
-                    YPos = 205
+                ' Legend slots run down three columns at x 40, 140 and 240, 19 rows each, 15 pixels
+                ' apart from y 40. The 20th entry starts the second column at (140, 40). Beyond 50 no
+                ' case matches, and XPos and YPos keep their last values.
+                Select Case CarNums
+                    Case 1
+                        XPos = 40
+                        YPos = 40
+                    Case 2
+                        XPos = 40
+                        YPos = 55
+                    Case 3
+                        XPos = 40
+                        YPos = 70
+                    Case 4
+                        XPos = 40
+                        YPos = 85
+                    Case 5
+                        XPos = 40
+                        YPos = 100
+                    Case 6
+                        XPos = 40
+                        YPos = 115
+                    Case 7
+                        XPos = 40
+                        YPos = 130
+                    Case 8
+                        XPos = 40
+                        YPos = 145
+                    Case 9
+                        XPos = 40
+                        YPos = 160
+                    Case 10
+                        XPos = 40
+                        YPos = 175
+                    Case 11
+                        XPos = 40
+                        YPos = 190
+                    Case 12
+                        XPos = 40
+                        YPos = 205
+                    Case 13
+                        XPos = 40
+                        YPos = 220
+                    Case 14
+                        XPos = 40
+                        YPos = 235
+                    Case 15
+                        XPos = 40
+                        YPos = 250
+                    Case 16
+                        XPos = 40
+                        YPos = 265
+                    Case 17
+                        XPos = 40
+                        YPos = 280
+                    Case 18
+                        XPos = 40
+                        YPos = 295
+                    Case 19
+                        XPos = 40
+                        YPos = 310
+                    Case 20
+                        XPos = 140
+                        YPos = 40
+                    Case 21
+                        XPos = 140
+                        YPos = 55
+                    Case 22
+                        XPos = 140
+                        YPos = 70
+                    Case 23
+                        XPos = 140
+                        YPos = 85
+                    Case 24
+                        XPos = 140
+                        YPos = 100
+                    Case 25
+                        XPos = 140
+                        YPos = 115
+                    Case 26
+                        XPos = 140
+                        YPos = 130
+                    Case 27
+                        XPos = 140
+                        YPos = 145
+                    Case 28
+                        XPos = 140
+                        YPos = 160
+                    Case 29
+                        XPos = 140
+                        YPos = 175
+                    Case 30
+                        XPos = 140
+                        YPos = 190
+                    Case 31
+                        XPos = 140
+                        YPos = 205
 
-                Case 32
-                    XPos = 140
-                    YPos = 220
+                    Case 32
+                        XPos = 140
+                        YPos = 220
 
-                Case 33
-                    XPos = 140
-                    YPos = 235
+                    Case 33
+                        XPos = 140
+                        YPos = 235
 
-                Case 34
-                    XPos = 140
-                    YPos = 250
+                    Case 34
+                        XPos = 140
+                        YPos = 250
 
-                Case 35
-                    XPos = 140
-                    YPos = 265
+                    Case 35
+                        XPos = 140
+                        YPos = 265
 
-                Case 36
-                    XPos = 140
-                    YPos = 280
+                    Case 36
+                        XPos = 140
+                        YPos = 280
 
-                Case 37
-                    XPos = 140
-                    YPos = 295
+                    Case 37
+                        XPos = 140
+                        YPos = 295
 
-                Case 38
-                    XPos = 140
-                    YPos = 310
+                    Case 38
+                        XPos = 140
+                        YPos = 310
 
-                Case 39
-                    XPos = 240
-                    YPos = 40
+                    Case 39
+                        XPos = 240
+                        YPos = 40
 
-                Case 40
-                    XPos = 240
-                    YPos = 55
-                Case 41
-                    XPos = 240
-                    YPos = 70
+                    Case 40
+                        XPos = 240
+                        YPos = 55
+                    Case 41
+                        XPos = 240
+                        YPos = 70
 
-                Case 42
-                    XPos = 240
-                    YPos = 85
+                    Case 42
+                        XPos = 240
+                        YPos = 85
 
-                Case 43
-                    XPos = 240
-                    YPos = 100
+                    Case 43
+                        XPos = 240
+                        YPos = 100
 
-                Case 44
-                    XPos = 240
-                    YPos = 115
+                    Case 44
+                        XPos = 240
+                        YPos = 115
 
-                Case 45
-                    XPos = 240
-                    YPos = 130
+                    Case 45
+                        XPos = 240
+                        YPos = 130
 
-                Case 46
-                    XPos = 240
-                    YPos = 145
+                    Case 46
+                        XPos = 240
+                        YPos = 145
 
-                Case 47
-                    XPos = 240
-                    YPos = 160
+                    Case 47
+                        XPos = 240
+                        YPos = 160
 
-                Case 48
-                    XPos = 240
-                    YPos = 175
+                    Case 48
+                        XPos = 240
+                        YPos = 175
 
-                Case 49
-                    XPos = 240
-                    YPos = 190
-                Case 50
-                    XPos = 240
-                    YPos = 205
+                    Case 49
+                        XPos = 240
+                        YPos = 190
+                    Case 50
+                        XPos = 240
+                        YPos = 205
 
-            End Select
-            Keys.FillRectangle(BrushIn, XPos, YPos, 8, 8)
-            Dim Font As New Font("Arial", 8, FontStyle.Italic)
-            ' The name starts 12 pixels right of the 8-pixel swatch and 2 pixels higher, to line
-            ' up with it.
-            Keys.DrawString(CarNames(Model - 400), Font, Brushes.Black, XPos + 12, YPos - 2)
-            Dim PenIn2 As New Pen(OutlineColor)
+                End Select
+                Keys.FillRectangle(BrushIn, XPos, YPos, 8, 8)
+                Dim Font As New Font("Arial", 8, FontStyle.Italic)
+                ' The name starts 12 pixels right of the 8-pixel swatch and 2 pixels higher, to line
+                ' up with it.
+                Keys.DrawString(CarNames(Model - 400), Font, Brushes.Black, XPos + 12, YPos - 2)
+                Dim PenIn2 As New Pen(OutlineColor)
 
-            Keys.DrawRectangle(PenIn2, XPos, YPos, 8, 8)
-            Me.PictureBox2.Image = Key
-            Me.PictureBox2.Invalidate()
+                Keys.DrawRectangle(PenIn2, XPos, YPos, 8, 8)
+                Me.PictureBox2.Image = Key
+                Me.PictureBox2.Invalidate()
+                Font.Dispose()
+                PenIn2.Dispose()
+                Keys.Dispose()
+            End If
             MapSA.Dispose()
             MapLS.Dispose()
             MapSF.Dispose()
+            MapLV.Dispose()
+            BrushIn.Dispose()
         End If
 
 

@@ -122,20 +122,32 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub ColourChosenForARowColoursOnlyThatModel()
-        Dim Lines = {"AddStaticVehicle(401, 1000.0, 1000.0, 10.0, 90.0, 1, 1);",
-                     "AddStaticVehicle(400, -1000.0, 1000.0, 10.0, 90.0, 1, 1);"}
+    Public Sub ColourChosenForARowColoursOnlyThatModelAndItsOneKeyEntry()
+        Dim Lines = {"CreateVehicle(401, 1000.0, 1000.0, 10.0, 90.0, -1, -1, 60);",
+                     "AddStaticVehicle(400, -1000.0, 1000.0, 10.0, 90.0, 1, 1);",
+                     "AddStaticVehicle(401, 0.0, -1000.0, 10.0, 90.0, 1, 1);",
+                     "CreateVehicle(401, 1000.0, -1000.0, 10.0, 90.0, -1, -1, 60);"}
         Plot(Lines)
         Main.clrOutline.Color = Color.Red
         WhenDialogOpens(AddressOf Accept)
         Raise(Main.datSetup, "OnCellClick", New DataGridViewCellEventArgs(2, 0))
         Assert.Equal(Color.Red.ToArgb(), Main.datSetup.Rows(0).Cells(2).Style.BackColor.ToArgb())
+        ' The dialog still holds red: cancelling it for the other row or for the outline keeps their colours.
+        WhenDialogOpens(AddressOf Cancel)
+        Raise(Main.datSetup, "OnCellClick", New DataGridViewCellEventArgs(2, 1))
+        Main.TabControl2.SelectedTab = Main.TabPage8
+        WhenDialogOpens(AddressOf Cancel)
+        Main.btnOutline.PerformClick()
 
         Plot(Lines)
         AssertColour(Color.Red, Main.PictureBox1.Image, StatePixel(1000, 1000))
         AssertColour(Color.Cyan, Main.PictureBox1.Image, StatePixel(-1000, 1000))
-        AssertColour(Color.Red, Main.PictureBox2.Image, New Point(14, 44))
+        Dim Landstalker As New Point(Int(Main.ScaleX(-1000)), Int(Main.ScaleY(1000)))
+        Assert.False(Shows(Main.PictureBox1.Image, New Rectangle(Landstalker.X - 1, Landstalker.Y - 1, 11, 11), Color.Red))
+        ' A repeated model keeps its first key entry and draws none over the next model's entry.
+        AssertColour(Color.Red, Main.PictureBox2.Image, New Point(44, 44))
         AssertColour(Color.Cyan, Main.PictureBox2.Image, New Point(14, 59))
+        Assert.False(Shows(Main.PictureBox2.Image, New Rectangle(41, 56, 6, 6), Color.Red))
     End Sub
 
     <Fact>
