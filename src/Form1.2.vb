@@ -79,8 +79,9 @@ Partial Public Class Form1
         picLSSat.InitialImage = picLSSat.Image
         picSfSat.InitialImage = picSfSat.Image
         picLvSat.InitialImage = picLvSat.Image
-        ' Image is narrowed to Bitmap here, which throws if the picture is not a Bitmap.
-        Key = PictureBox2.Image
+        ' The key is drawn on a copy, so the picture's InitialImage stays blank for Update Cars and
+        ' Clear All Images to restore.
+        Key = New Bitmap(PictureBox2.Image)
         ' Assigning Value raises ValueChanged only if it differs from the current value. That
         ' handler is what sets BlipSize.
         numSwitch.Value = 8

@@ -162,6 +162,7 @@ Public Class JobTests
         Main.btnClearAll.PerformClick()
         Assert.Same(Main.PictureBox4.InitialImage, Main.PictureBox4.Image)
         Assert.Same(Main.PictureBox2.InitialImage, Main.PictureBox2.Image)
+        AssertColour(Color.White, Main.PictureBox2.Image, New Point(14, 44))
         Assert.Equal("All images have sucessfully been reset.", Main.lblStatus.Text)
     End Sub
 

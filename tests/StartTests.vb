@@ -11,7 +11,6 @@ Public Class StartTests
             Assert.Same(Map.Image, Map.InitialImage)
         Next
         Assert.NotNull(Main.PictureBox2.InitialImage)
-        Assert.Same(Main.PictureBox2.Image, Field("Key"))
         Assert.Equal("Idle.", Main.lblStatus.Text)
     End Sub
 End Class
