@@ -271,10 +271,11 @@ Partial Public Class Form1
         End If
     End Sub
     ''' <summary>
-    ''' Fires for any mouse button. The box is closed and the picker opens even on a non-left
-    ''' release.
+    ''' Only a left-button release, the end of the drag that MouseDown started, closes the box and
+    ''' opens the picker.
     ''' </summary>
     Private Sub PictureBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp, picSaSat.MouseUp
+        If e.Button <> Windows.Forms.MouseButtons.Left Then Exit Sub
         If radHybrid.Checked = True Then
             EndDrawing(PictureBox1, e.X, e.Y)
         Else
@@ -325,6 +326,7 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub PictureBox4_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox4.MouseUp, picLSSat.MouseUp
+        If e.Button <> Windows.Forms.MouseButtons.Left Then Exit Sub
         If radHybrid.Checked = True Then
             EndDrawing(PictureBox4, e.X, e.Y)
         Else
@@ -365,6 +367,7 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub PictureBox3_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox3.MouseUp, picSfSat.MouseUp
+        If e.Button <> Windows.Forms.MouseButtons.Left Then Exit Sub
         If radHybrid.Checked = True Then
             EndDrawing(PictureBox3, e.X, e.Y)
         Else
@@ -404,7 +407,7 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub picLVHy_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picLVHy.MouseUp, picLvSat.MouseUp
-        ' Unlike the other maps, only a left-button release ends the box here.
+        ' As on the other maps, only a left-button release ends the box.
         If e.Button = Windows.Forms.MouseButtons.Left Then
             If radHybrid.Checked = True Then
                 EndDrawing(picLVHy, e.X, e.Y)
@@ -500,7 +503,9 @@ Partial Public Class Form1
                 DrawREC.Y = Y
                 DrawREC.Height = StartPoint.Y - Y
             End If
-            PicBox.CreateGraphics.DrawRectangle(DrawPen, DrawREC)
+            Using Canvas As Graphics = PicBox.CreateGraphics
+                Canvas.DrawRectangle(DrawPen, DrawREC)
+            End Using
         End If
     End Sub
     ''' <summary>
@@ -547,6 +552,8 @@ Partial Public Class Form1
         ' The ordered bounds must be set on PawnSelector before ShowDialog, because the dialog
         ' reads them when it opens.
         SendCoordsInOrder(XStart, XEnd, YStart, YEnd)
+        If CanvasGO IsNot Nothing Then CanvasGO.Dispose()
+        If CanvasBMP IsNot Nothing Then CanvasBMP.Dispose()
         CanvasBMP = New Bitmap(Me.Width, Me.Height, Imaging.PixelFormat.Format24bppRgb)
         CanvasGO = Graphics.FromImage(CanvasBMP)
         CanvasGO.Clear(Color.White)
@@ -697,12 +704,13 @@ Partial Public Class Form1
         ' failed plot.
         If Occ <> 0 Then
             lblStatus.Text = "Plotting Result: Success"
-            ' In VB, / is floating-point division, so the percentages are not truncated. Round
-            ' keeps two decimals, and Occ = 35 gives 35 / 70 * 100 = 50.
+            ' Vehicles are measured against the 700 limit and types against the 70 limit. In VB, /
+            ' is floating-point division, so the percentages are not truncated. Round keeps two
+            ' decimals, and Occ = 350 gives 350 / 700 * 100 = 50.
             txtOutput.Text = "Plotting Results:" & Chr(13) & Chr(10) & _
                                 "==============================" & Chr(13) & Chr(10) & _
-                                Chr(9) & "Total Vehicles Plotted: " & Occ & " / 70  (" & System.Math.Round(Occ / 70 * 100, 2) & "%)" & Chr(13) & Chr(10) & _
-                                Chr(9) & "Vehicle Types Plotted: " & CarNums & " / 700 (" & System.Math.Round(CarNums / 700 * 100, 2) & "%)" & Chr(13) & Chr(10) & _
+                                Chr(9) & "Total Vehicles Plotted: " & Occ & " / 700  (" & System.Math.Round(Occ / 700 * 100, 2) & "%)" & Chr(13) & Chr(10) & _
+                                Chr(9) & "Vehicle Types Plotted: " & CarNums & " / 70 (" & System.Math.Round(CarNums / 70 * 100, 2) & "%)" & Chr(13) & Chr(10) & _
                                 "==============================" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & _
                                 "SA:MP Limit Data:" & Chr(13) & Chr(10) & _
                                 Chr(9) & "Maximum Types Allowed: 70" & Chr(13) & Chr(10) & _

@@ -427,7 +427,7 @@ Partial Public Class Form1
 
                     Me.picLvSat.Image = NewLVPic
 
-                    Me.picSfSat.Invalidate()
+                    Me.picLvSat.Invalidate()
                 Else
 
                     Me.picLVHy.Image = NewLVPic

@@ -8,11 +8,10 @@ Partial Public Class Form1
     'Button to save the map being viewed to a picture
     Public Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         lblStatus.Text = "Saving vehicle map..."
-        ' Cancelling the dialog uses the same label as an error, so the status reads "Save
-        ' canceled." in both cases.
+        ' Cancelling the dialog jumps to the same label as an error; Err tells the two apart.
         If savOut.ShowDialog() <> DialogResult.OK Then GoTo BreakSave
-        ' Any exception raised after this point, including from Image.Save, jumps to BreakSave, so
-        ' a failed write shows the same status text as a cancel.
+        ' Any exception raised after this point, including from Image.Save, jumps to BreakSave,
+        ' which shows its message.
         On Error GoTo BreakSave
         ' Hybrid reads the PictureBox1/3/4 and picLVHy set. Any other choice reads the Sat set,
         ' matching which set radSatellite_CheckedChanged makes visible.
@@ -49,6 +48,7 @@ Partial Public Class Form1
 
 BreakSave:
         lblStatus.Text = "Save canceled."
+        If Err.Number <> 0 Then lblStatus.Text = "Save failed: " & Err.Description
 
     End Sub
 
@@ -63,7 +63,7 @@ BreakSave:
         lblStatus.Text = "Saving key..."
         If savOut.ShowDialog() <> DialogResult.OK Then GoTo BreakKey
         ' The error handler is set only after the dialog returns OK, so any exception from
-        ' Key.Save is reported as a cancel.
+        ' Key.Save is reported with its message, and a cancel as a cancel.
         On Error GoTo BreakKey
 
         Key.Save(savOut.FileName)
@@ -74,6 +74,7 @@ BreakSave:
 
 BreakKey:
         lblStatus.Text = "Save canceled."
+        If Err.Number <> 0 Then lblStatus.Text = "Save failed: " & Err.Description
     End Sub
 
     ''' <summary>

@@ -23,7 +23,7 @@ Public Class RuleTests
         Plot(Enumerable.Repeat("AddStaticVehicle(400, 1000.0, 1000.0, 10.0, 0.0, 1, 1);", 75).ToArray())
 
         Assert.Equal({"400 Landstalker 70"}, Rows())
-        Assert.Contains("Total Vehicles Plotted: 70 / 70", Main.txtOutput.Text)
+        Assert.Contains("Total Vehicles Plotted: 70 / 700", Main.txtOutput.Text)
     End Sub
 
     <Fact>
