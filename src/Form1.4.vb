@@ -65,7 +65,7 @@ Partial Public Class Form1
             Dim NewModel As Boolean = Not CarCounted(VehicleID - 400)
             ' This runs once per distinct model. CarNums counts distinct models and also sets the
             ' legend slot below.
-            If Not CarCounted(VehicleID - 400) Then
+            If NewModel Then
                 ' The count shown is whatever CarCounts holds at first sighting; this method never
                 ' changes it.
                 testarray = New String() {CStr(VehicleID), CarNames(VehicleID - 400), Nothing, CStr(CarCounts(VehicleID - 400))}

@@ -85,7 +85,7 @@ Partial Public Class Form1
             ' so needs 213 entries. CarCounted keeps a model to one table row, added the first
             ' time it is met.
             Dim NewModel As Boolean = Not CarCounted(Model - 400)
-            If CarCounted(Model - 400) = False Then
+            If NewModel Then
 
 
                 ' The third cell is left empty and gets its colour from SetCellBackColor. The
