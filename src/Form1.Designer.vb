@@ -97,7 +97,7 @@ Partial Class Form1
         Me.clmColor = New System.Windows.Forms.DataGridViewButtonColumn()
         Me.clmOccurances = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.lblBlipColor = New System.Windows.Forms.Label()
-        Me.aaabb = New System.Windows.Forms.TabPage()
+        Me.tabPlotOutput = New System.Windows.Forms.TabPage()
         Me.txtOutput = New System.Windows.Forms.TextBox()
         Me.TabPage14 = New System.Windows.Forms.TabPage()
         Me.txtPawnOut = New System.Windows.Forms.TextBox()
@@ -144,7 +144,7 @@ Partial Class Form1
         Me.grpOptions.SuspendLayout()
         Me.Panel1.SuspendLayout()
         CType(Me.datSetup, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.aaabb.SuspendLayout()
+        Me.tabPlotOutput.SuspendLayout()
         Me.TabPage14.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -492,7 +492,7 @@ Partial Class Form1
         'cmsCCP
         '
         Me.cmsCCP.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.ToolStripMenuItem2, Me.ToolStripMenuItem3})
-        Me.cmsCCP.Name = "ContextMenuStrip1"
+        Me.cmsCCP.Name = "cmsCCP"
         Me.cmsCCP.Size = New System.Drawing.Size(113, 70)
         '
         'ToolStripMenuItem1
@@ -956,7 +956,7 @@ Partial Class Form1
         'tabOutput
         '
         Me.tabOutput.Controls.Add(Me.TabPage10)
-        Me.tabOutput.Controls.Add(Me.aaabb)
+        Me.tabOutput.Controls.Add(Me.tabPlotOutput)
         Me.tabOutput.Controls.Add(Me.TabPage14)
         Me.tabOutput.Location = New System.Drawing.Point(534, 200)
         Me.tabOutput.Name = "tabOutput"
@@ -1073,16 +1073,16 @@ Partial Class Form1
         Me.lblBlipColor.TabIndex = 3
         Me.lblBlipColor.Text = resources.GetString("lblBlipColor.Text")
         '
-        'aaabb
+        'tabPlotOutput
         '
-        Me.aaabb.Controls.Add(Me.txtOutput)
-        Me.aaabb.Location = New System.Drawing.Point(4, 22)
-        Me.aaabb.Name = "aaabb"
-        Me.aaabb.Padding = New System.Windows.Forms.Padding(3)
-        Me.aaabb.Size = New System.Drawing.Size(342, 316)
-        Me.aaabb.TabIndex = 1
-        Me.aaabb.Text = "Plot Output"
-        Me.aaabb.UseVisualStyleBackColor = True
+        Me.tabPlotOutput.Controls.Add(Me.txtOutput)
+        Me.tabPlotOutput.Location = New System.Drawing.Point(4, 22)
+        Me.tabPlotOutput.Name = "tabPlotOutput"
+        Me.tabPlotOutput.Padding = New System.Windows.Forms.Padding(3)
+        Me.tabPlotOutput.Size = New System.Drawing.Size(342, 316)
+        Me.tabPlotOutput.TabIndex = 1
+        Me.tabPlotOutput.Text = "Plot Output"
+        Me.tabPlotOutput.UseVisualStyleBackColor = True
         '
         'txtOutput
         '
@@ -1190,8 +1190,8 @@ Partial Class Form1
         Me.grpOptions.PerformLayout()
         Me.Panel1.ResumeLayout(False)
         CType(Me.datSetup, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.aaabb.ResumeLayout(False)
-        Me.aaabb.PerformLayout()
+        Me.tabPlotOutput.ResumeLayout(False)
+        Me.tabPlotOutput.PerformLayout()
         Me.TabPage14.ResumeLayout(False)
         Me.TabPage14.PerformLayout()
         Me.ResumeLayout(False)

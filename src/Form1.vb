@@ -35,7 +35,7 @@ Partial Public Class Form1
     Friend WithEvents clmColor As System.Windows.Forms.DataGridViewButtonColumn
     Friend WithEvents clmOccurances As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents lblBlipColor As System.Windows.Forms.Label
-    Friend WithEvents aaabb As System.Windows.Forms.TabPage
+    Friend WithEvents tabPlotOutput As System.Windows.Forms.TabPage
     Friend WithEvents txtOutput As System.Windows.Forms.TextBox
     Friend WithEvents TabPage14 As System.Windows.Forms.TabPage
     Friend WithEvents txtPawnOut As System.Windows.Forms.TextBox
