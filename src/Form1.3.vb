@@ -447,7 +447,7 @@ Partial Public Class Form1
     ''' already current does not change SelectedIndex, so the radio and tab handlers don't keep
     ''' re-triggering each other.
     ''' </summary>
-    Private Sub TabControl1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
+    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
         Select Case TabControl1.SelectedIndex
             Case 0
                 radSAMap.Checked = True
@@ -586,37 +586,35 @@ Partial Public Class Form1
     ''' map axis orientation. StartX 500 and EndX -200 give SentMinX -200 and SentMaxX 500.
     ''' </summary>
     Sub SendCoordsInOrder(ByVal StartX As Single, ByVal EndX As Single, ByVal StartY As Single, ByVal EndY As Single)
-        Dim Sub1 As Single
-        Dim Sub2 As Single
-        Dim Sub3 As Single
-        Dim Sub4 As Single
-        Dim Msg As String
-        Msg = Nothing
+        Dim MinY As Single
+        Dim MaxX As Single
+        Dim MinX As Single
+        Dim MaxY As Single
 
-        'Setting up subs
+        'Ordering the bounds
         If EndX > StartX Then
-            Sub3 = StartX
-            Sub2 = EndX
+            MinX = StartX
+            MaxX = EndX
         Else
-            Sub3 = EndX
-            Sub2 = StartX
+            MinX = EndX
+            MaxX = StartX
         End If
 
         ' Ordering is done after conversion, so Y bounds are sorted in map units even if the pixel
         ' Y axis runs the other way.
         If EndY > StartY Then
-            Sub1 = StartY
-            Sub4 = EndY
+            MinY = StartY
+            MaxY = EndY
         Else
-            Sub1 = EndY
-            Sub4 = StartY
+            MinY = EndY
+            MaxY = StartY
         End If
 
-        'Sending subs to PawnSelector for insertion
-        PawnSelector.SentMinX = Sub3
-        PawnSelector.SentMaxX = Sub2
-        PawnSelector.SentMinY = Sub1
-        PawnSelector.SentMaxY = Sub4
+        'Sending the bounds to PawnSelector for insertion
+        PawnSelector.SentMinX = MinX
+        PawnSelector.SentMaxX = MaxX
+        PawnSelector.SentMinY = MinY
+        PawnSelector.SentMaxY = MaxY
 
     End Sub
     Private Sub btnLineColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLineColor.Click
@@ -647,10 +645,10 @@ Partial Public Class Form1
     ''' Wired to Click rather than CheckedChanged, so only a user click toggles btnOutline. Setting
     ''' Checked in code does not.
     ''' </summary>
-    Private Sub radOutlineYes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radOutlineYes.Click
+    Private Sub radOutlineYes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radOutlineYes.Click
         btnOutline.Enabled = True
     End Sub
-    Private Sub radOutlineNo_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radOutlineNo.Click
+    Private Sub radOutlineNo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radOutlineNo.Click
         btnOutline.Enabled = False
     End Sub
 #End Region
