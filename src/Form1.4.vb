@@ -14,7 +14,7 @@ Partial Public Class Form1
         Dim PosX As Single, PosY As Single, PosZ As Single
         Dim CurrObject As String = Nothing
         Dim Drawer As Pen = Nothing, br As SolidBrush
-        Dim G1 As Graphics, G2 As Graphics, BO As Graphics, G3 As Graphics, G4 As Graphics
+        Dim G1 As Graphics, G2 As Graphics, G5 As Graphics, G3 As Graphics, G4 As Graphics
         ' In VB string comparison Nothing equals "", so an empty line also exits here.
         If Line = Nothing Then Exit Sub
         ' InStr with Text compare matches the prefix in any letter case, but the Replace below is
@@ -61,15 +61,15 @@ Partial Public Class Form1
         ' Model ids 400 to 612 map to indexes 0 to 212. CarNames, ColorArray, CarCounted and
         ' CarCounts must each hold at least 213 entries.
         If VehicleID - 400 >= 0 And VehicleID - 400 <= 212 Then
-            Dim testarray() As String
+            Dim Row() As String
             Dim NewModel As Boolean = Not CarCounted(VehicleID - 400)
             ' This runs once per distinct model. CarNums counts distinct models and also sets the
             ' legend slot below.
             If NewModel Then
                 ' The count shown is whatever CarCounts holds at first sighting; this method never
                 ' changes it.
-                testarray = New String() {CStr(VehicleID), CarNames(VehicleID - 400), Nothing, CStr(CarCounts(VehicleID - 400))}
-                datSetup.Rows.Add(testarray)
+                Row = New String() {CStr(VehicleID), CarNames(VehicleID - 400), Nothing, CStr(CarCounts(VehicleID - 400))}
+                datSetup.Rows.Add(Row)
                 CarCounted(VehicleID - 400) = True
                 ' Row index CarNums is the row just added only while the grid had exactly CarNums
                 ' rows before the Add.
@@ -80,7 +80,7 @@ Partial Public Class Form1
             G1 = Graphics.FromImage(NewPic)
             G2 = Graphics.FromImage(NewLSPic)
             G3 = Graphics.FromImage(NewSFPic)
-            BO = Graphics.FromImage(NewLVPic)
+            G5 = Graphics.FromImage(NewLVPic)
             G1.InterpolationMode = InterpolationMode.HighQualityBicubic
             If radSAMap.Checked Then
                 If radSatellite.Checked Then
@@ -229,9 +229,9 @@ Partial Public Class Form1
             End If
             If radLVMap.Checked Then
                 If radSatellite.Checked Then
-                    BO.DrawImage(picLvSat.Image, 0, 0, 637, 634)
+                    G5.DrawImage(picLvSat.Image, 0, 0, 637, 634)
                 Else
-                    BO.DrawImage(picLVHy.Image, 0, 0, 637, 634)
+                    G5.DrawImage(picLVHy.Image, 0, 0, 637, 634)
                 End If
                 ' Same pairing as above, with the 637 x 634 draw size.
                 Dim CoordX As Single = GetCoordX(637, 2487.3875, 0, 2977.858, PosX)
@@ -241,26 +241,26 @@ Partial Public Class Form1
                     Dim right = New Point(CInt(CoordX + BlipSize), CInt(CoordY + BlipSize))
                     Dim middle = New Point(CInt(0.5 * BlipSize + CoordX), CInt(CoordY))
                     Dim MyArray() As Point = {lower, middle, right}
-                    BO.FillPolygon(br, MyArray)
+                    G5.FillPolygon(br, MyArray)
                     If radOutlineYes.Checked Then
                         Drawer = New Pen(OutlineColor)
-                        BO.DrawPolygon(Drawer, MyArray)
+                        G5.DrawPolygon(Drawer, MyArray)
                     End If
                 ElseIf chkBelow.Checked And PosZ <= Convert.ToSingle(numMinZ.Value) Then
                     Dim Top = New Point(CInt(CoordX), CInt(CoordY - BlipSize))
                     Dim Right = New Point(CInt(CoordX + BlipSize), CInt(CoordY - BlipSize))
                     Dim Bottom = New Point(CInt(0.5 * BlipSize + CoordX), CInt(CoordY))
                     Dim MyArray() As Point = {Top, Bottom, Right}
-                    BO.FillPolygon(br, MyArray)
+                    G5.FillPolygon(br, MyArray)
                     If radOutlineYes.Checked Then
                         Drawer = New Pen(OutlineColor)
-                        BO.DrawPolygon(Drawer, MyArray)
+                        G5.DrawPolygon(Drawer, MyArray)
                     End If
                 Else
-                    BO.FillRectangle(br, CoordX, CoordY, BlipSize, BlipSize)
+                    G5.FillRectangle(br, CoordX, CoordY, BlipSize, BlipSize)
                     If radOutlineYes.Checked Then
                         Drawer = New Pen(OutlineColor)
-                        BO.DrawRectangle(Drawer, CoordX, CoordY, BlipSize, BlipSize)
+                        G5.DrawRectangle(Drawer, CoordX, CoordY, BlipSize, BlipSize)
                     End If
                 End If
                 If radSatellite.Checked Then
@@ -508,12 +508,12 @@ Partial Public Class Form1
                 Drawer2.Dispose()
                 G4.Dispose()
             End If
-            ' G1 to BO, the brush and the outline pen are released here on every path through the
-            ' range check, including when their map was not selected.
+            ' The map graphics, the brush and the outline pen are released here on every path through
+            ' the range check, including when their map was not selected.
             G1.Dispose()
             G2.Dispose()
             G3.Dispose()
-            BO.Dispose()
+            G5.Dispose()
             br.Dispose()
             If Drawer IsNot Nothing Then Drawer.Dispose()
         End If
