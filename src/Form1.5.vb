@@ -5,13 +5,6 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 
-    'Define array of car names
-
-    'Define array of colors
-
-    'Define array of boolean to check if a car has already been added to the list
-
-
     ''' <summary>
     ''' Reads one script line holding "CreateVehicle(". The call name and every space are removed,
     ''' and the text is split on commas. The first four fields become Model, X, Y and Z. For example
@@ -32,21 +25,21 @@ Partial Public Class Form1
 
         If Line = Nothing Then Exit Sub
         If InStr(Line, "CreateVehicle(", CompareMethod.Text) < 1 Then Exit Sub
-        Dim NewString As String = Replace(Expression:=Line, Find:="CreateVehicle(", Replacement:="", Start:=1)
-        Dim NewString2 As String = Replace(Expression:=NewString, Find:=" ", Replacement:="")
+        Dim SimplerLine As String = Replace(Expression:=Line, Find:="CreateVehicle(", Replacement:="", Start:=1)
+        Dim EditLine As String = Replace(Expression:=SimplerLine, Find:=" ", Replacement:="")
 
         ' Scanning stops at the fourth comma, so later fields are never read. Fields that are not
         ' reached keep 0, and a line with no comma leaves Model at 0, which is outside 400 to 612
         ' and draws nothing.
-        For i As Integer = 0 To NewString2.Length - 1
+        For i As Integer = 0 To EditLine.Length - 1
 
             ' A "/" or a null character met before the fourth comma abandons the whole line. A
             ' commented-out call, or a division inside the first four arguments, therefore draws
             ' nothing and adds no table row.
-            If CType(NewString2(i), String) = "/" Or NewString2(i) = Chr(0) Then Exit Sub
+            If EditLine(i) = "/" Or EditLine(i) = Chr(0) Then Exit Sub
 
-            If Not CType(NewString2(i), String) = "," Then
-                CheckText = CheckText & CType(NewString2(i), String)
+            If Not EditLine(i) = "," Then
+                CheckText = CheckText & EditLine(i)
             Else
                 Select Case Position
                     Case 0
@@ -648,21 +641,20 @@ Partial Public Class Form1
         'Used to count the number of occurances each vehicle is used on the map.
         'Depreciated, use accCStatementEX instead
         If Occ >= 70 Then Exit Sub
-        Dim Position As Integer = 0
         Dim Model As Integer = 0
         Dim CheckText As String = Nothing
         If Line = Nothing Then Exit Sub
         If InStr(Line, "AddStaticVehicle(", CompareMethod.Text) < 1 Then Exit Sub
 
 
-        Dim NewString As String = Replace(Expression:=Line, Find:="AddStaticVehicle(", Replacement:="", Start:=1)
-        Dim NewString2 As String = Replace(Expression:=NewString, Find:=" ", Replacement:="")
-        For i As Integer = 0 To NewString2.Length - 1
+        Dim SimplerLine As String = Replace(Expression:=Line, Find:="AddStaticVehicle(", Replacement:="", Start:=1)
+        Dim EditLine As String = Replace(Expression:=SimplerLine, Find:=" ", Replacement:="")
+        For i As Integer = 0 To EditLine.Length - 1
 
-            If CType(NewString2(i), String) = "/" Or NewString2(i) = Chr(0) Then Exit Sub
+            If EditLine(i) = "/" Or EditLine(i) = Chr(0) Then Exit Sub
 
-            If Not CType(NewString2(i), String) = "," Then
-                CheckText = CheckText & CType(NewString2(i), String)
+            If Not EditLine(i) = "," Then
+                CheckText = CheckText & EditLine(i)
             Else
                 Model = CInt(Val(CheckText))
                 CheckText = Nothing
@@ -686,21 +678,20 @@ Partial Public Class Form1
     Public Sub AccCStatementEx(ByVal Line As String)
         'Counts the number of occurances of an entry. Used to generate the Vehicles Used table.
         If Occ >= 70 Then Exit Sub
-        Dim Position As Integer = 0
         Dim Model As Integer = 0
         Dim CheckText As String = Nothing
         If Line = Nothing Then Exit Sub
         If InStr(Line, "CreateVehicle(", CompareMethod.Text) < 1 Then Exit Sub
 
-        Dim NewString As String = Replace(Expression:=Line, Find:="CreateVehicle(", Replacement:="", Start:=1)
-        Dim NewString2 As String = Replace(Expression:=NewString, Find:=" ", Replacement:="")
+        Dim SimplerLine As String = Replace(Expression:=Line, Find:="CreateVehicle(", Replacement:="", Start:=1)
+        Dim EditLine As String = Replace(Expression:=SimplerLine, Find:=" ", Replacement:="")
 
-        For i As Integer = 0 To NewString2.Length - 1
+        For i As Integer = 0 To EditLine.Length - 1
 
-            If CType(NewString2(i), String) = "/" Or NewString2(i) = Chr(0) Then Exit Sub
+            If EditLine(i) = "/" Or EditLine(i) = Chr(0) Then Exit Sub
 
-            If Not CType(NewString2(i), String) = "," Then
-                CheckText = CheckText & CType(NewString2(i), String)
+            If Not EditLine(i) = "," Then
+                CheckText = CheckText & EditLine(i)
             Else
                 Model = CInt(Val(CheckText))
                 CheckText = Nothing
