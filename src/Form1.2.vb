@@ -136,8 +136,7 @@ Partial Public Class Form1
         If dat.Columns(e.ColumnIndex).Name = "clmColor" Then
             ' A cancelled dialog leaves the cell and the vehicle's colour as they were.
             If clrOutline.ShowDialog() <> DialogResult.OK Then Exit Sub
-            ' The color column is addressed by index 2 here, not by name.
-            SetCellBackColor(datSetup, e.RowIndex, 2, clrOutline.Color)
+            SetCellBackColor(datSetup, e.RowIndex, clmColor.Index, clrOutline.Color)
         End If
     End Sub
 

@@ -714,11 +714,11 @@ Partial Public Class Form1
                                 Chr(9) & "Maximum Types Allowed: 70" & Chr(13) & Chr(10) & _
                                 Chr(9) & "Max vehicles allowed: 700" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & _
                                 "©2007 Galtaro of SA:MP"
-            tabOutput.SelectTab(1)
+            tabOutput.SelectTab(tabPlotOutput)
         Else
             lblStatus.Text = "Plotting Result: Failed"
             txtOutput.Text = "Plotting Results:" & Chr(13) & Chr(10) & "ERROR: No valid data to plot."
-            tabOutput.SelectTab(1)
+            tabOutput.SelectTab(tabPlotOutput)
         End If
 
     End Sub

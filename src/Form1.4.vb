@@ -73,7 +73,7 @@ Partial Public Class Form1
                 CarCounted(VehicleID - 400) = True
                 ' Row index CarNums is the row just added only while the grid had exactly CarNums
                 ' rows before the Add.
-                SetCellBackColor(datSetup, CarNums, 2, ColorArray(VehicleID - 400))
+                SetCellBackColor(datSetup, CarNums, clmColor.Index, ColorArray(VehicleID - 400))
                 CarNums += 1
             End If
             br = New SolidBrush(ColorArray(VehicleID - 400))

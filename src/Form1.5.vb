@@ -89,7 +89,7 @@ Partial Public Class Form1
                 CarCounted(Model - 400) = True
                 ' CarNums is used as the row index before it is raised, which matches the new row
                 ' only while datSetup began empty and no row has been removed.
-                SetCellBackColor(datSetup, CarNums, 2, ColorArray(Model - 400))
+                SetCellBackColor(datSetup, CarNums, clmColor.Index, ColorArray(Model - 400))
                 CarNums = CarNums + 1
             End If
 
